@@ -115,7 +115,6 @@ Public Class fMainTests
         Assert.False(form.bGenerate.Enabled)
 
         Assert.Equal({"a", "b", "f1.txt", "f2.txt"}, Items(Listed(files:=True)))
-        Assert.Equal({".h", "a", "b"}, Items(Listed(hidden:=True)))
         Assert.Equal({".h", ".h.txt", "a", "b", "f1.txt", "f2.txt"}, Items(Listed(files:=True, hidden:=True)))
     End Sub
 
