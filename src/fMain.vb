@@ -12,48 +12,55 @@ Public Class fMain
     ''' </summary>
     Private Sub AddToList(CurrentPath As String)
 
-        For Each SubFolder As String In My.Computer.FileSystem.GetDirectories(CurrentPath)
-            Dim Dir As New ListItem
+        Try
 
-            Dir.ID = SubFolder
-            Dir.Name = My.Computer.FileSystem.GetFileInfo(SubFolder).Name
-            Dir.IsFile = False
+            For Each SubFolder As String In My.Computer.FileSystem.GetDirectories(CurrentPath)
+                Dim Dir As New ListItem
 
-            If chkHidden.Checked = True Then
-                listB.Items.Add(Dir.Name)
-            Else
-                ' The Hidden bit is masked out of the attribute flags, so an item that is also
-                ' ReadOnly or System is still tested on that bit alone.
-                If (File.GetAttributes(SubFolder) And FileAttributes.Hidden) <> FileAttributes.Hidden Then
-                    listB.Items.Add(Dir.Name)
-                End If
-            End If
-
-        Next
-
-        ' Folders are always listed; files only when the box is checked. Because listB is Sorted,
-        ' folders and files end up mixed in name order.
-        If chkFiles.Checked = True Then
-
-            For Each subFile As String In My.Computer.FileSystem.GetFiles(CurrentPath)
-
-                Dim File As New ListItem
-
-                File.ID = subFile
-                File.Name = My.Computer.FileSystem.GetFileInfo(subFile).Name
-                File.IsFile = True
+                Dir.ID = SubFolder
+                Dir.Name = My.Computer.FileSystem.GetFileInfo(SubFolder).Name
+                Dir.IsFile = False
 
                 If chkHidden.Checked = True Then
-                    listB.Items.Add(File.Name)
+                    listB.Items.Add(Dir.Name)
                 Else
-                    If (System.IO.File.GetAttributes(subFile) And System.IO.FileAttributes.Hidden) <> System.IO.FileAttributes.Hidden Then
-                        listB.Items.Add(File.Name)
+                    ' The Hidden bit is masked out of the attribute flags, so an item that is also
+                    ' ReadOnly or System is still tested on that bit alone.
+                    If (File.GetAttributes(SubFolder) And FileAttributes.Hidden) <> FileAttributes.Hidden Then
+                        listB.Items.Add(Dir.Name)
                     End If
                 End If
 
             Next
 
-        End If
+            ' Folders are always listed; files only when the box is checked. Because listB is Sorted,
+            ' folders and files end up mixed in name order.
+            If chkFiles.Checked = True Then
+
+                For Each subFile As String In My.Computer.FileSystem.GetFiles(CurrentPath)
+
+                    Dim File As New ListItem
+
+                    File.ID = subFile
+                    File.Name = My.Computer.FileSystem.GetFileInfo(subFile).Name
+                    File.IsFile = True
+
+                    If chkHidden.Checked = True Then
+                        listB.Items.Add(File.Name)
+                    Else
+                        If (System.IO.File.GetAttributes(subFile) And System.IO.FileAttributes.Hidden) <> System.IO.FileAttributes.Hidden Then
+                            listB.Items.Add(File.Name)
+                        End If
+                    End If
+
+                Next
+
+            End If
+
+        Catch ex As Exception
+            ' A saved path that is gone or cannot be read is reported instead of ending the program.
+            MsgBox("Could not read the folder " & CurrentPath, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Alrotro DataList")
+        End Try
 
         StatusSet()
 
@@ -141,8 +148,8 @@ Public Class fMain
 
         AddToList(tDIR.Text)
 
-        ' Disabled so a second click cannot add the same entries twice; browse, clear and remove
-        ' turn it back on.
+        ' Disabled so a second click cannot add the same entries twice; browse and clear turn it
+        ' back on, and so does remove once the list is empty.
         bGenerate.Enabled = False
 
         StatusSet()
@@ -175,7 +182,7 @@ Public Class fMain
 
     Private Sub bClear_Click(sender As System.Object, e As System.EventArgs) Handles bClear.Click
 
-        If MsgBox("Are you sure you want to clear the list?", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Clear List") = MsgBoxResult.Yes Then
+        If MsgBox("Are you sure you want to clear the list?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Clear List") = MsgBoxResult.Yes Then
 
             listB.Items.Clear()
 
@@ -191,7 +198,7 @@ Public Class fMain
 
         listB.Items.Remove(listB.SelectedItem)
 
-        bGenerate.Enabled = True
+        bGenerate.Enabled = (listB.Items.Count = 0)
 
         StatusSet()
 

@@ -125,6 +125,13 @@ Public Class fMainTests
         form.bRefresh.PerformClick()
         Assert.Equal({"a", "b", "c"}, Items(form))
         Assert.Equal("3 items found", form.lblStatus.Text)
+
+        Dim said As String = Nothing
+        form.tDIR.Text = Path.Combine(Dir, "gone")
+        Answer("OK", Sub(box) said = Message(box))
+        form.bRefresh.PerformClick()
+        Assert.Equal("Could not read the folder " & form.tDIR.Text, said)
+        Assert.Equal("0 items found", form.lblStatus.Text)
     End Sub
 
     Private Class DropTarget
@@ -175,13 +182,17 @@ Public Class fMainTests
     End Sub
 
     <Fact>
-    Public Sub RemoveTakesTheSelectedItemAndEnablesAddToList()
+    Public Sub RemoveTakesTheSelectedItemAndEnablesAddToListOnceEmpty()
         Dim form As fMain = Listed()
         form.listB.SelectedItem = "a"
         form.bRemove.PerformClick()
         Assert.Equal({"b"}, Items(form))
-        Assert.True(form.bGenerate.Enabled)
+        Assert.False(form.bGenerate.Enabled)
         Assert.Equal("1 items found", form.lblStatus.Text)
+
+        form.listB.SelectedItem = "b"
+        form.bRemove.PerformClick()
+        Assert.True(form.bGenerate.Enabled)
     End Sub
 
     <Fact>
